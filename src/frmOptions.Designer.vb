@@ -93,7 +93,6 @@ Partial Class frmOptions
         '
         'btOK
         '
-        Me.btOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btOK.Location = New System.Drawing.Point(635, 480)
         Me.btOK.Margin = New System.Windows.Forms.Padding(2)
         Me.btOK.Name = "btOK"

@@ -61,13 +61,9 @@ Public Class frmOptions
         ' The port is checked before the day count, so only the first invalid field is reported.
         If Not Syvoza.slTools.cTools.IsInteger(txtSplioFTPPort.Text) Then
             Syvoza.slTools.SyvozaMessage.Show("Le numéro de port saisi est invalide", "Erreur de saisie")
-            ' btOK has DialogResult OK, so resetting it to None is what keeps the dialog open
-            ' after an input error. Without it, the form would close as if accepted.
-            Me.DialogResult = Windows.Forms.DialogResult.None
         Else
             If Not Syvoza.slTools.cTools.IsInteger(tbGenerationDays.Text) Then
                 Syvoza.slTools.SyvozaMessage.Show("Le nombre de jours à générer doit être un entier", "Erreur de saisie")
-                Me.DialogResult = Windows.Forms.DialogResult.None
             Else
                 def.gConfig.DaysToGenerate = CInt(tbGenerationDays.Text)
                 def.gConfig.GenerateAllFidel = chkAllFidel.Checked
@@ -94,6 +90,10 @@ Public Class frmOptions
                 def.gConfig.headers.First(Function(x) x.OutputType = def.OutputFileType.Orders).FileHeader = tbOrdersSplio.Text
                 def.gConfig.headers.First(Function(x) x.OutputType = def.OutputFileType.OrderItems).FileHeader = tbOrderItemsSplio.Text
                 ConfigurationManager.WriteConfig()
+                ' btOK has no DialogResult of its own: the dialog closes as accepted only here, so it
+                ' stays open after an input error (Mono closes a modal dialog as soon as a button
+                ' sets one, before the button's Click handler runs).
+                Me.DialogResult = Windows.Forms.DialogResult.OK
             End If
         End If
     End Sub

@@ -98,17 +98,19 @@ Public Class frmOptionsTests
     Public Sub OK_WithABadPortThenABadDayCount_ShowsTheErrorKeepsTheDialogOpenAndSavesNothing()
         Dim before = File.ReadAllText(ConfigurationManager.ConfigFile)
         Dim seen As New List(Of String)
+        Dim closed = False
         RunDialog(Sub(dialog)
+                      AddHandler dialog.FormClosed, Sub() closed = True
                       dialog.txtSplioFTPPort.Text = "21a"
                       dialog.tbGenerationDays.Text = "1.5"
                       dialog.btOK.PerformClick()
-                      seen.Add(SyvozaMessage.LastText & " " & dialog.DialogResult.ToString() & " " & dialog.Visible.ToString())
+                      seen.Add(SyvozaMessage.LastText & " " & dialog.DialogResult.ToString() & " closed " & closed.ToString())
                       dialog.txtSplioFTPPort.Text = "21"
                       dialog.btOK.PerformClick()
-                      seen.Add(SyvozaMessage.LastText & " " & dialog.DialogResult.ToString() & " " & dialog.Visible.ToString())
+                      seen.Add(SyvozaMessage.LastText & " " & dialog.DialogResult.ToString() & " closed " & closed.ToString())
                       dialog.btCancel.PerformClick()
                   End Sub)
-        Assert.Equal({"Le numéro de port saisi est invalide None True", "Le nombre de jours à générer doit être un entier None True"}, seen)
+        Assert.Equal({"Le numéro de port saisi est invalide None closed False", "Le nombre de jours à générer doit être un entier None closed False"}, seen)
         Assert.Equal(before, File.ReadAllText(ConfigurationManager.ConfigFile))
     End Sub
 
@@ -180,10 +182,13 @@ Public Class frmOptionsTests
         Assert.Equal(before, def.gConfig.LastPhoneNormalization)
     End Sub
 
-    ''' <summary>Shows the dialog as the host does, runs act once it is shown, and returns what ShowDialog returned.</summary>
+    ''' <summary>
+    ''' Shows the dialog as the host does, runs act in its message loop as a user's clicks would run,
+    ''' and returns what ShowDialog returned.
+    ''' </summary>
     Private Shared Function RunDialog(ByVal act As Action(Of frmOptions)) As DialogResult
         Using dialog As New frmOptions()
-            AddHandler dialog.Shown, Sub() act(dialog)
+            AddHandler dialog.Shown, Sub() dialog.BeginInvoke(act, dialog)
             Return dialog.ShowDialog()
         End Using
     End Function
