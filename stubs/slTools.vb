@@ -23,11 +23,9 @@ Namespace slTools
         ''' <summary>False keeps the box from showing: only a test's own call sets it.</summary>
         Public Shared ShowBox As Boolean = True
         Public Shared LastText As String
-        Public Shared LastCaption As String
 
         Public Shared Sub Show(ByVal text As String, ByVal caption As String)
             LastText = text
-            LastCaption = caption
             If ShowBox Then MessageBox.Show(text, caption)
         End Sub
 
