@@ -100,6 +100,11 @@ Public Class frmOptions
 
     Private Sub btSplioFTPTest_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btSplioFTPTest.Click
         Dim errorFTP As String = ""
+        ' The port is checked as btOK_Click checks it, before anything is stored or sent.
+        If Not Syvoza.slTools.cTools.IsInteger(txtSplioFTPPort.Text) Then
+            Syvoza.slTools.SyvozaMessage.Show("Le numéro de port saisi est invalide", "Erreur de saisie")
+            Exit Sub
+        End If
         def.gConfig.SplioFTPServer = txtSplioFTPServer.Text
         def.gConfig.SplioFTPPort = CInt(txtSplioFTPPort.Text)
         def.gConfig.SplioFTPUser = txtSplioFTPUser.Text

@@ -142,14 +142,21 @@ Public Class frmOptionsTests
     End Sub
 
     <Fact>
-    Public Sub TestFTP_WithAWrongPassword_ShowsTheServersRefusal()
+    Public Sub TestFTP_WithABadPortThenAWrongPassword_ShowsEachError()
         Dim uploaded = Path.Combine(FtpUploadFolder, "test.csv")
         File.Delete(uploaded)
+        Dim before = File.ReadAllText(ConfigurationManager.ConfigFile)
+        Dim badPort = ""
         RunDialog(Sub(dialog)
                       dialog.txtSplioFTPUploadDirectory.Text = "/in/"
+                      dialog.txtSplioFTPPort.Text = ""
+                      dialog.btSplioFTPTest.PerformClick()
+                      badPort = SyvozaMessage.LastText & " saved " & (File.ReadAllText(ConfigurationManager.ConfigFile) <> before).ToString()
+                      dialog.txtSplioFTPPort.Text = "2121"
                       dialog.btSplioFTPTest.PerformClick()
                       dialog.btCancel.PerformClick()
                   End Sub)
+        Assert.Equal("Le numéro de port saisi est invalide saved False", badPort)
         Assert.StartsWith("Erreur d'envoi de fichier" & Environment.NewLine, SyvozaMessage.LastText)
         Assert.Contains("530", SyvozaMessage.LastText)
         Assert.False(File.Exists(uploaded))
